@@ -50,6 +50,7 @@ Public Class Biraci
         con.Open()
         sqlBiraci = "SELECT * FROM BIRACI WHERE ZaglavljeID=" & memorandumID
         daBiraci = New OleDbDataAdapter(sqlBiraci, con)
+        dsBiraci.Clear()
         daBiraci.Fill(dsBiraci, "DataAdapterNameBiraci")
         con.Close()
 
@@ -199,7 +200,11 @@ Public Class Biraci
         Return (kontrolnaSuma Mod 11 <> 0)
     End Function
 
-    Private Sub btnSaveRecord_Click(sender As Object, e As EventArgs) Handles btnSaveRecord.Click
+    ''' <summary>
+    ''' Runs the checks of a voter's fields and returns poruka: its initial text alone when every
+    ''' check passed, else that text with the message of each failed check.
+    ''' </summary>
+    Private Function proveriBiraca() As String
         ' "\w" matches if the text holds at least one letter, digit or underscore anywhere. It is
         ' not a whole-field pattern.
         Dim itemCheckRegularName As New Regex("\w")
@@ -211,88 +216,97 @@ Public Class Biraci
         Dim poruka As String
         poruka = "Подаци о бирачу нису унети ! "
 
+        If txtIme.Text = "" Then poruka += vbCrLf & "Недостаје име бирача ! "
+        If itemCheckRegularName.IsMatch(txtIme.Text) Then
+            poruka = poruka
+        Else
+            poruka += vbCrLf & "Неадекватно име бирача ! "
+        End If
+        If txtPrezime.Text = "" Then poruka += vbCrLf & "Недостаје презиме бирача ! "
+        If itemCheckRegularName.IsMatch(txtPrezime.Text) Then
+            poruka = poruka
+        Else
+            poruka += vbCrLf & "Неадекватно презиме бирача ! "
+        End If
+        If itemCheckRegularName.IsMatch(txtImeRoditelja.Text) Then
+            poruka = poruka
+        Else
+            poruka += vbCrLf & "Неaдекватно име једног од родитеља ! "
+        End If
+        If txtJMBG.Text = "" Then poruka += vbCrLf & "Недостаје ЈМБГ ! "
+        If proveriJMBG(txtJMBG.Text) = "" Then
+            poruka = poruka
+        Else
+            poruka += vbCrLf & proveriJMBG(txtJMBG.Text)
+        End If
+        If itemCheckRegularName.IsMatch(txtMestoRodjenja.Text) Then
+            poruka = poruka
+        Else
+            poruka += vbCrLf & "Неадекватан назив места рођења ! "
+        End If
+        If itemCheckRegularSection.IsMatch(txtUlicaBroj.Text) Then
+            poruka = poruka
+        Else
+            poruka += vbCrLf & "Неадекватан унос назива улице и броја ! "
+        End If
+        If txtPostanskiBroj.Text = "" Then poruka += vbCrLf & "Недостаје поштански број ! "
+        If itemCheckRegularPostal.IsMatch(txtPostanskiBroj.Text) Then
+            poruka = poruka
+        Else
+            poruka += vbCrLf & "Неадекватан поштански број ! "
+        End If
+        If itemCheckRegularPostal.IsMatch(txtPostanskiBroj.Text) Then
+            poruka = poruka
+        Else
+            poruka += vbCrLf & "Неадекватан број поште ! "
+        End If
+        If txtMesto.Text = "" Then poruka += vbCrLf & "Недостаје место становања ! "
+        If itemCheckRegularName.IsMatch(txtMesto.Text) Then
+            poruka = poruka
+        Else
+            poruka += vbCrLf & "Неадекватан назив места становања ! "
+        End If
+        If txtBirackoMesto.Text = "" Then poruka += vbCrLf & "Недостаје број бирачког места ! "
+        If itemCheckRegularNumber.IsMatch(txtBirackoMesto.Text) Then
+            poruka = poruka
+        Else
+            poruka += vbCrLf & "Неадекватан број бирачког места ! "
+        End If
+        If txtTekuciBroj.Text = "" Then poruka += vbCrLf & "Недостаје текући број ! "
+
+        Return poruka
+    End Function
+
+    Private Sub upisiBiraca(nr As DataRow)
+        nr("ZaglavljeID") = memorandumID
+        nr("Ime") = txtIme.Text
+        nr("Prezime") = txtPrezime.Text
+        nr("ImeRoditelja") = txtImeRoditelja.Text
+        nr("JMBG") = txtJMBG.Text
+        nr("MestoRodjenja") = txtMestoRodjenja.Text
+        nr("UlicaBroj") = txtUlicaBroj.Text
+        nr("PostanskiBroj") = txtPostanskiBroj.Text
+        nr("Mesto") = txtMesto.Text
+        ' Parse cannot fail here because itemCheckRegularNumber already required 1 to 3
+        ' digits.
+        nr("BirackoMesto") = Integer.Parse(txtBirackoMesto.Text)
+        nr("TekuciBroj") = txtTekuciBroj.Text
+    End Sub
+
+    Private Sub btnSaveRecord_Click(sender As Object, e As EventArgs) Handles btnSaveRecord.Click
         ' -1 occurs only for an empty list where New was not pressed; in that case Save does
         ' nothing.
         If countRowsBiraci <> -1 Then
             ' Generates the INSERT command from the SELECT so that daBiraci.Update can write the
             ' new row.
             Dim cb As New OleDbCommandBuilder(daBiraci)
-
-            If txtIme.Text = "" Then poruka += vbCrLf & "Недостаје име бирача ! "
-            If itemCheckRegularName.IsMatch(txtIme.Text) Then
-                poruka = poruka
-            Else
-                poruka += vbCrLf & "Неадекватно име бирача ! "
-            End If
-            If txtPrezime.Text = "" Then poruka += vbCrLf & "Недостаје презиме бирача ! "
-            If itemCheckRegularName.IsMatch(txtPrezime.Text) Then
-                poruka = poruka
-            Else
-                poruka += vbCrLf & "Неадекватно презиме бирача ! "
-            End If
-            If itemCheckRegularName.IsMatch(txtImeRoditelja.Text) Then
-                poruka = poruka
-            Else
-                poruka += vbCrLf & "Неaдекватно име једног од родитеља ! "
-            End If
-            If txtJMBG.Text = "" Then poruka += vbCrLf & "Недостаје ЈМБГ ! "
-            If proveriJMBG(txtJMBG.Text) = "" Then
-                poruka = poruka
-            Else
-                poruka += vbCrLf & proveriJMBG(txtJMBG.Text)
-            End If
-            If itemCheckRegularName.IsMatch(txtMestoRodjenja.Text) Then
-                poruka = poruka
-            Else
-                poruka += vbCrLf & "Неадекватан назив места рођења ! "
-            End If
-            If itemCheckRegularSection.IsMatch(txtUlicaBroj.Text) Then
-                poruka = poruka
-            Else
-                poruka += vbCrLf & "Неадекватан унос назива улице и броја ! "
-            End If
-            If txtPostanskiBroj.Text = "" Then poruka += vbCrLf & "Недостаје поштански број ! "
-            If itemCheckRegularPostal.IsMatch(txtPostanskiBroj.Text) Then
-                poruka = poruka
-            Else
-                poruka += vbCrLf & "Неадекватан поштански број ! "
-            End If
-            If itemCheckRegularPostal.IsMatch(txtPostanskiBroj.Text) Then
-                poruka = poruka
-            Else
-                poruka += vbCrLf & "Неадекватан број поште ! "
-            End If
-            If txtMesto.Text = "" Then poruka += vbCrLf & "Недостаје место становања ! "
-            If itemCheckRegularName.IsMatch(txtMesto.Text) Then
-                poruka = poruka
-            Else
-                poruka += vbCrLf & "Неадекватан назив места становања ! "
-            End If
-            If txtBirackoMesto.Text = "" Then poruka += vbCrLf & "Недостаје број бирачког места ! "
-            If itemCheckRegularNumber.IsMatch(txtBirackoMesto.Text) Then
-                poruka = poruka
-            Else
-                poruka += vbCrLf & "Неадекватан број бирачког места ! "
-            End If
-            If txtTekuciBroj.Text = "" Then poruka += vbCrLf & "Недостаје текући број ! "
+            Dim poruka As String = proveriBiraca()
 
             ' The message unchanged from its initial text means no check appended an error.
             If poruka = "Подаци о бирачу нису унети ! " Then
                 Dim nr As DataRow
                 nr = dsBiraci.Tables("DataAdapterNameBiraci").NewRow
-                nr("ZaglavljeID") = memorandumID
-                nr("Ime") = txtIme.Text
-                nr("Prezime") = txtPrezime.Text
-                nr("ImeRoditelja") = txtImeRoditelja.Text
-                nr("JMBG") = txtJMBG.Text
-                nr("MestoRodjenja") = txtMestoRodjenja.Text
-                nr("UlicaBroj") = txtUlicaBroj.Text
-                nr("PostanskiBroj") = txtPostanskiBroj.Text
-                nr("Mesto") = txtMesto.Text
-                ' Parse cannot fail here because itemCheckRegularNumber already required 1 to 3
-                ' digits.
-                nr("BirackoMesto") = Integer.Parse(txtBirackoMesto.Text)
-                nr("TekuciBroj") = txtTekuciBroj.Text
+                upisiBiraca(nr)
                 dsBiraci.Tables("DataAdapterNameBiraci").Rows.Add(nr)
                 maxRowsBiraci = (maxRowsBiraci - 1)
                 countRowsBiraci = 0
@@ -319,6 +333,47 @@ Public Class Biraci
             Else
                 MsgBox(vbCrLf & poruka)
             End If
+        End If
+    End Sub
+
+    Private Sub btnUpdateRecord_Click(sender As Object, e As EventArgs) Handles btnUpdateRecord.Click
+        ' Stores the text boxes into the shown voter after the same checks as Save.
+        If countRowsBiraci <> -1 Then
+            Dim cb As New OleDbCommandBuilder(daBiraci)
+            Dim poruka As String = proveriBiraca()
+
+            If poruka = "Подаци о бирачу нису унети ! " Then
+                upisiBiraca(dsBiraci.Tables("DataAdapterNameBiraci").Rows(countRowsBiraci))
+
+                Try
+                    daBiraci.Update(dsBiraci, "DataAdapterNameBiraci")
+                    MsgBox("Подаци о бирачу су измењени ! ")
+                Catch ex As Exception
+                    MsgBox("Грешка ! Подаци о бирачу нису измењени ! ")
+                End Try
+
+                RefreshRecords()
+                NavigateRecords()
+            Else
+                MsgBox(vbCrLf & poruka)
+            End If
+        End If
+    End Sub
+
+    Private Sub btnDeleteRecord_Click(sender As Object, e As EventArgs) Handles btnDeleteRecord.Click
+        If countRowsBiraci <> -1 Then
+            Dim cb As New OleDbCommandBuilder(daBiraci)
+            dsBiraci.Tables("DataAdapterNameBiraci").Rows(countRowsBiraci).Delete()
+
+            Try
+                daBiraci.Update(dsBiraci, "DataAdapterNameBiraci")
+                MsgBox("Подаци о бирачу су избрисани ! ")
+            Catch ex As Exception
+                MsgBox("Грешка ! Подаци о бирачу нису избрисани ! ")
+            End Try
+
+            RefreshRecords()
+            NavigateRecords()
         End If
     End Sub
 

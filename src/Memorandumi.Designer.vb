@@ -429,6 +429,7 @@ Partial Class Memorandumi
         '
         'dgvBIRACI
         '
+        Me.dgvBIRACI.AllowUserToAddRows = False
         Me.dgvBIRACI.AllowUserToOrderColumns = True
         Me.dgvBIRACI.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
             Or System.Windows.Forms.AnchorStyles.Left) _

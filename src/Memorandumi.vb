@@ -66,10 +66,12 @@ Public Class Memorandumi
 
         sqlMemorandumi = "SELECT * FROM MEMORANDUMI"
         daDokumenti = New OleDbDataAdapter(sqlMemorandumi, con)
+        dsMemorandumi.Clear()
         daDokumenti.Fill(dsMemorandumi, "DataAdapterNameMemorandumi")
 
         sqlBiraci = "SELECT * FROM BIRACI"
         daBiraci = New OleDbDataAdapter(sqlBiraci, con)
+        dsBiraci.Clear()
         daBiraci.Fill(dsBiraci, "DataAdapterNameBiraci")
 
         con.Close()
@@ -84,7 +86,7 @@ Public Class Memorandumi
         countRowsMemorandumi = maxRowsMemorandumi - 1
 
         ' Podaci o broju dokumenata
-        lblBrojDokumenata.Text = "Број докумената: " & CStr(maxRowsMemorandumi + 1)
+        lblBrojDokumenata.Text = "Број докумената: " & CStr(maxRowsMemorandumi)
 
     End Sub
 
@@ -378,9 +380,9 @@ Public Class Memorandumi
             ' The grid's last row is its new-row entry, so it is never removed.
             If dgvBIRACI.SelectedRows.Count > 0 AndAlso _
             dgvBIRACI.SelectedRows(0).Index <> dgvBIRACI.Rows.Count - 1 Then
-                ' Removing a bound grid row deletes its DataRow, and the Update below sends that
-                ' delete to the database.
-                dgvBIRACI.Rows.RemoveAt(dgvBIRACI.SelectedRows(0).Index)
+                ' Removing the row through the grid's binding source deletes its DataRow, and the
+                ' Update below sends that delete to the database.
+                BIRACIBindingSource.RemoveAt(dgvBIRACI.SelectedRows(0).Index)
                 Me.BIRACITableAdapter.Update(Me.DBDataSet.BIRACI)
             End If
         Catch ex As Exception
