@@ -36,10 +36,6 @@ Public Class DBDataSet
         Protected Overrides Function NewRowFromBuilder(builder As DataRowBuilder) As DataRow
             Return New BIRACIRow(builder)
         End Function
-
-        Protected Overrides Function GetRowType() As Type
-            Return GetType(BIRACIRow)
-        End Function
     End Class
 
     Public Class BIRACIRow
@@ -49,10 +45,7 @@ Public Class DBDataSet
             MyBase.New(builder)
         End Sub
 
-        Public Property ZaglavljeID As Integer
-            Get
-                Return CInt(Me("ZaglavljeID"))
-            End Get
+        Public WriteOnly Property ZaglavljeID As Integer
             Set(value As Integer)
                 Me("ZaglavljeID") = value
             End Set
