@@ -356,6 +356,7 @@ Public Class Memorandumi
             Me.BIRACIBindingSource.EndEdit()
             Me.BIRACITableAdapter.Update(Me.DBDataSet.BIRACI)
             MsgBox("Подаци о бирачима су снимљени ! ")
+            Call NavigateRecords()
         Catch ex As Exception
             MsgBox("Грешка ! Подаци о бирачима нису снимљени ! " & Chr(13) & Chr(10) & "Вредности које сте унели нису валидне ! ")
         End Try

@@ -138,6 +138,7 @@ Public Class MemorandumiTests
                 Next
                 Assert.Equal("Подаци о бирачима су снимљени ! ", Click(window.btnUpdateBiraci))
                 Assert.Equal({"1|Ања", "1|Петар"}, Query("SELECT ZaglavljeID, Ime FROM BIRACI ORDER BY ID"))
+                Assert.Equal({"Ања", "Петар", ""}, VoterNames(window))
             End Sub)
     End Sub
 
