@@ -156,7 +156,7 @@ Public Class Biraci
     Private Function proveriJMBG(JMBG As String) As String
         If Len(JMBG) <> 13 Then
             proveriJMBG = "ЈМБГ треба да се састоји од 13 цифара ! "
-        ElseIf Not IsNumeric(JMBG) Then
+        ElseIf Not Regex.IsMatch(JMBG, "^[0-9]+$") Then
             proveriJMBG = "ЈМБГ треба да се састоји искључиво од цифара ! "
         ElseIf Not (proveriDatumJMBG(JMBG)) Then
             proveriJMBG = "Датум из ЈМБГ није валидан ! "

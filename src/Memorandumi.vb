@@ -82,7 +82,7 @@ Public Class Memorandumi
 
         maxRowsMemorandumi = dsMemorandumi.Tables("DataAdapterNameMemorandumi").Rows.Count
         ' Starts on the last row. For example, 5 rows give index 4. With no rows the index becomes
-        ' -1, which the navigation, update and insert handlers test for.
+        ' -1, and NavigateRecords, update and delete then show and change no document.
         countRowsMemorandumi = maxRowsMemorandumi - 1
 
         ' Podaci o broju dokumenata
@@ -93,26 +93,29 @@ Public Class Memorandumi
     ' Filling the data
     Private Sub NavigateRecords()
 
-        ' Čuvam podatak o ID memorandumu
-        memorandumID = Integer.Parse(dsMemorandumi.Tables("DataAdapterNameMemorandumi").Rows(countRowsMemorandumi)(0))
+        ' With no documents there is no row to show.
+        If maxRowsMemorandumi > 0 Then
+            ' Čuvam podatak o ID memorandumu
+            memorandumID = Integer.Parse(dsMemorandumi.Tables("DataAdapterNameMemorandumi").Rows(countRowsMemorandumi)(0))
 
-        ' Prikazivanje podataka o memorandumu
-        lblBroj.Text = dsMemorandumi.Tables("DataAdapterNameMemorandumi").Rows(countRowsMemorandumi)(1)
-        ' Ordinals 0, 1 and 2 are read as ID, Broj and Datum in the column order SELECT * returns.
-        ' Reordering the table's columns changes what these reads get.
-        lblDatum.Text = dsMemorandumi.Tables("DataAdapterNameMemorandumi").Rows(countRowsMemorandumi)(2)
+            ' Prikazivanje podataka o memorandumu
+            lblBroj.Text = dsMemorandumi.Tables("DataAdapterNameMemorandumi").Rows(countRowsMemorandumi)(1)
+            ' Ordinals 0, 1 and 2 are read as ID, Broj and Datum in the column order SELECT * returns.
+            ' Reordering the table's columns changes what these reads get.
+            lblDatum.Text = dsMemorandumi.Tables("DataAdapterNameMemorandumi").Rows(countRowsMemorandumi)(2)
 
-        ' Memorandum search
-        txtSelectBroj.Text = dsMemorandumi.Tables("DataAdapterNameMemorandumi").Rows(countRowsMemorandumi)(1)
-        dtpSelectDatum.Value = dsMemorandumi.Tables("DataAdapterNameMemorandumi").Rows(countRowsMemorandumi)(2)
+            ' Memorandum search
+            txtSelectBroj.Text = dsMemorandumi.Tables("DataAdapterNameMemorandumi").Rows(countRowsMemorandumi)(1)
+            dtpSelectDatum.Value = dsMemorandumi.Tables("DataAdapterNameMemorandumi").Rows(countRowsMemorandumi)(2)
 
-        ' Memorandum update
-        txtSelectBrojUpdate.Text = dsMemorandumi.Tables("DataAdapterNameMemorandumi").Rows(countRowsMemorandumi)(1)
-        dtpSelectDatumUpdate.Value = dsMemorandumi.Tables("DataAdapterNameMemorandumi").Rows(countRowsMemorandumi)(2)
+            ' Memorandum update
+            txtSelectBrojUpdate.Text = dsMemorandumi.Tables("DataAdapterNameMemorandumi").Rows(countRowsMemorandumi)(1)
+            dtpSelectDatumUpdate.Value = dsMemorandumi.Tables("DataAdapterNameMemorandumi").Rows(countRowsMemorandumi)(2)
 
-        ' Memorandum delete
-        txtSelectBrojDelete.Text = dsMemorandumi.Tables("DataAdapterNameMemorandumi").Rows(countRowsMemorandumi)(1)
-        dtpSelectDatumDelete.Value = dsMemorandumi.Tables("DataAdapterNameMemorandumi").Rows(countRowsMemorandumi)(2)
+            ' Memorandum delete
+            txtSelectBrojDelete.Text = dsMemorandumi.Tables("DataAdapterNameMemorandumi").Rows(countRowsMemorandumi)(1)
+            dtpSelectDatumDelete.Value = dsMemorandumi.Tables("DataAdapterNameMemorandumi").Rows(countRowsMemorandumi)(2)
+        End If
 
         ' Prikazivanje podataka o biracima
 
@@ -199,15 +202,14 @@ Public Class Memorandumi
     ' Memorandum UPDATE
     Private Sub btnUpdateMemorandum_Click(sender As Object, e As EventArgs) Handles btnUpdateMemorandum.Click
 
-        ' Moves an index of -1 to 0 before it is used to address a row.
-        If countRowsMemorandumi = -1 Then
+        ' With no documents there is no row to change.
+        If maxRowsMemorandumi = 0 Then
 
-            countRowsMemorandumi += 1
+            Exit Sub
 
         End If
 
-        ' The string is parsed back with the current culture, so the round trip assumes that
-        ' culture reads the sr-Latn-RS short-date pattern.
+        ' The string is parsed back with the same culture.
         Dim datum As String = dtpSelectDatumUpdate.Value.ToString("d", System.Globalization.CultureInfo.CreateSpecificCulture("sr-Latn-RS"))
         ' The builder supplies the Insert, Update and Delete commands that daDokumenti.Update
         ' needs. It needs SELECT * to return a primary key or unique column.
@@ -217,7 +219,7 @@ Public Class Memorandumi
 
         dsMemorandumi.Tables("DataAdapterNameMemorandumi").Rows(countRowsMemorandumi)(1) = txtSelectBrojUpdate.Text
 
-        dsMemorandumi.Tables("DataAdapterNameMemorandumi").Rows(countRowsMemorandumi)(2) = DateTime.Parse(datum)
+        dsMemorandumi.Tables("DataAdapterNameMemorandumi").Rows(countRowsMemorandumi)(2) = DateTime.Parse(datum, System.Globalization.CultureInfo.CreateSpecificCulture("sr-Latn-RS"))
 
         ' Update vrednosti u originalnoj bazi
         daDokumenti.Update(dsMemorandumi, "DataAdapterNameMemorandumi")
@@ -256,10 +258,10 @@ Public Class Memorandumi
 
         btnAddMemorandum.Enabled = True
         btnDeleteMemorandum.Enabled = True
-        btnInsertMemorandum.Enabled = True
-        btnSearchBroj.Enabled = False
-        btnSearchDatum.Enabled = False
-        btnUpdateMemorandum.Enabled = False
+        btnInsertMemorandum.Enabled = False
+        btnSearchBroj.Enabled = True
+        btnSearchDatum.Enabled = True
+        btnUpdateMemorandum.Enabled = True
 
         txtInsertBroj.Clear()
         dtpInsertDatum.ResetText()
@@ -273,49 +275,44 @@ Public Class Memorandumi
 
         Dim message As String = ""
 
-        ' Nothing is inserted while the index is -1.
-        If countRowsMemorandumi <> -1 Then
+        Dim cb As New OleDbCommandBuilder(daDokumenti)
+        Dim datum As String = dtpInsertDatum.Value.ToString("d", System.Globalization.CultureInfo.CreateSpecificCulture("sr-Latn-RS"))
 
-            Dim cb As New OleDbCommandBuilder(daDokumenti)
-            Dim datum As String = dtpInsertDatum.Value.ToString("d", System.Globalization.CultureInfo.CreateSpecificCulture("sr-Latn-RS"))
+        ' Only the number is checked, since the date picker always has a value.
+        If txtInsertBroj.Text <> "" Then
 
-            ' Only the number is checked, since the date picker always has a value.
-            If txtInsertBroj.Text <> "" Then
+            Dim newRow As DataRow = dsMemorandumi.Tables("DataAdapterNameMemorandumi").NewRow()
+            newRow("Broj") = txtInsertBroj.Text
+            newRow("Datum") = DateTime.Parse(datum, System.Globalization.CultureInfo.CreateSpecificCulture("sr-Latn-RS"))
+            dsMemorandumi.Tables("DataAdapterNameMemorandumi").Rows.Add(newRow)
 
-                Dim newRow As DataRow = dsMemorandumi.Tables("DataAdapterNameMemorandumi").NewRow()
-                newRow("Broj") = txtInsertBroj.Text
-                newRow("Datum") = DateTime.Parse(datum)
-                dsMemorandumi.Tables("DataAdapterNameMemorandumi").Rows.Add(newRow)
+            maxRowsMemorandumi -= 1
+            countRowsMemorandumi = 0
 
-                maxRowsMemorandumi -= 1
-                countRowsMemorandumi = 0
+            Try
+                daDokumenti.Update(dsMemorandumi, "DataAdapterNameMemorandumi")
+                MsgBox("Нови документ је формиран ! ")
 
-                Try
-                    daDokumenti.Update(dsMemorandumi, "DataAdapterNameMemorandumi")
-                    MsgBox("Нови документ је формиран ! ")
+            Catch ex As System.Exception
+                MsgBox("Дошло је до грешке ! " & Chr(13) & Chr(10) & "Нови документ није формиран ! ")
+            End Try
 
-                Catch ex As System.Exception
-                    MsgBox("Дошло је до грешке ! " & Chr(13) & Chr(10) & "Нови документ није формиран ! ")
-                End Try
+            Call RefreshRecords()
+            Call NavigateRecords()
 
-                Call RefreshRecords()
-                Call NavigateRecords()
+            btnAddMemorandum.Enabled = True
+            btnDeleteMemorandum.Enabled = True
+            btnInsertMemorandum.Enabled = False
+            btnSearchBroj.Enabled = True
+            btnSearchDatum.Enabled = True
+            btnUpdateMemorandum.Enabled = True
 
-                btnAddMemorandum.Enabled = True
-                btnDeleteMemorandum.Enabled = True
-                btnInsertMemorandum.Enabled = False
-                btnSearchBroj.Enabled = True
-                btnSearchDatum.Enabled = True
-                btnUpdateMemorandum.Enabled = True
+            txtInsertBroj.Clear()
+            dtpInsertDatum.ResetText()
 
-                txtInsertBroj.Clear()
-                dtpInsertDatum.ResetText()
-
-            Else
-                message = "Нови документ није формиран ! " & Chr(13) & Chr(10) & "Нисте унели број документа ! "
-                MsgBox(message)
-            End If
-
+        Else
+            message = "Нови документ није формиран ! " & Chr(13) & Chr(10) & "Нисте унели број документа ! "
+            MsgBox(message)
         End If
 
     End Sub
@@ -325,7 +322,7 @@ Public Class Memorandumi
         ' Brisanje zaglavlja mora da dovede do brisanja svih biraca koji se odnose na to zaglavlje
         If MessageBox.Show("Да ли желите да избришете овај документ?", "Брисање документа", MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation) = Windows.Forms.DialogResult.No Then
             MsgBox("Брисање овог документа је отказано!")
-        Else
+        ElseIf maxRowsMemorandumi > 0 Then
             Dim cb As New OleDbCommandBuilder(daDokumenti)
             ' This only marks the row deleted. The database delete happens at the Update call
             ' below.
@@ -449,10 +446,6 @@ Public Class Memorandumi
     Private Sub btnSearchDatum_Click(sender As Object, e As EventArgs) Handles btnSearchDatum.Click
 
         Dim memorandumSearch As New DataSet
-        Dim datum As String = dtpSelectDatum.Value.ToString("d", System.Globalization.CultureInfo.CreateSpecificCulture("sr-Latn-RS"))
-        ' Dots become slashes so this string can be compared with the Datum values in the loop
-        ' below.
-        datum = Replace(datum, ".", "/")
 
         con.Open()
 
@@ -475,7 +468,7 @@ Public Class Memorandumi
 
             For j As Integer = 0 To dsMemorandumi.Tables("DataAdapterNameMemorandumi").Rows.Count - 1
 
-                If dsMemorandumi.Tables("DataAdapterNameMemorandumi").Rows(j).Item("Datum") = datum Then
+                If dsMemorandumi.Tables("DataAdapterNameMemorandumi").Rows(j).Item("Datum") = dtpSelectDatum.Value.Date Then
                     countRowsMemorandumi = j
                 End If
             Next

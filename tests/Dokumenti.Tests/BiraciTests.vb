@@ -44,6 +44,7 @@ Public Class BiraciTests
                 Type(form, Valid)
                 Assert.Equal("Подаци о бирачу су унети ! ", Click(form.btnSaveRecord))
                 Assert.Equal({"1|" & String.Join("|", Valid)}, Query("SELECT ZaglavljeID, Ime, Prezime, ImeRoditelja, JMBG, MestoRodjenja, UlicaBroj, PostanskiBroj, Mesto, BirackoMesto, TekuciBroj FROM BIRACI"))
+                Assert.Equal("Први бирач ! ", Click(form.btnPreviousRecord))
             End Sub)
     End Sub
 
@@ -55,6 +56,7 @@ Public Class BiraciTests
                 Dim cases = {
                     (3, "010199071000", "ЈМБГ треба да се састоји од 13 цифара ! "),
                     (3, "01019907100a8", "ЈМБГ треба да се састоји искључиво од цифара ! "),
+                    (3, "0101990.10008", "ЈМБГ треба да се састоји искључиво од цифара ! "),
                     (3, "3102990710000", "Датум из ЈМБГ није валидан ! "),
                     (3, "0101990710009", "ЈМБГ није валидан ! "),
                     (6, "2100", "Неадекватан поштански број ! "),

@@ -19,6 +19,23 @@ Public Class MemorandumiTests
     End Sub
 
     <Fact>
+    Public Sub J1_StartsOnAnEmptyTableThatTakesTheFirstDocument()
+        Run(Sub()
+                Execute("DELETE FROM MEMORANDUMI")
+                Forms.Memorandumi.Show()
+                Dim window = Forms.Memorandumi
+                Assert.Equal("Број докумената: 0", window.lblBrojDokumenata.Text)
+                Assert.Equal("", Click(window.btnUpdateMemorandum))
+                Assert.Equal("Да ли желите да избришете овај документ?", Click(window.btnDeleteMemorandum, DialogResult.Yes))
+                Click(window.btnAddMemorandum)
+                window.txtInsertBroj.Text = "1/2027"
+                Assert.Equal("Нови документ је формиран ! ", Click(window.btnInsertMemorandum))
+                Assert.Equal({"1/2027"}, Query("SELECT Broj FROM MEMORANDUMI"))
+                Assert.Equal("1/2027", window.lblBroj.Text)
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub J2_BrowseDocumentsAndTheirEnds()
         Run(Sub()
                 AddDocument("2", #12/5/2026#)
@@ -67,6 +84,10 @@ Public Class MemorandumiTests
                 Assert.Equal({"Ана", ""}, VoterNames(window))
                 window.dtpSelectDatum.Value = #12/9/2026#
                 Assert.Equal("Не постоји документ са тим датумом !", Click(window.btnSearchDatum))
+                System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("en-US")
+                window.dtpSelectDatum.Value = #12/5/2026#
+                Assert.Equal("", Click(window.btnSearchDatum))
+                Assert.Equal("2", window.lblBroj.Text)
             End Sub)
     End Sub
 
@@ -88,6 +109,12 @@ Public Class MemorandumiTests
                 window.txtInsertBroj.Text = "3"
                 Click(window.btnResetMemorandum)
                 Assert.Equal("", window.txtInsertBroj.Text)
+                System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("en-US")
+                Click(window.btnAddMemorandum)
+                window.txtInsertBroj.Text = "3"
+                window.dtpInsertDatum.Value = #12/16/2026#
+                Click(window.btnInsertMemorandum)
+                Assert.Equal({"2026-12-16"}, Query("SELECT date(Datum) FROM MEMORANDUMI WHERE Broj = '3'"))
             End Sub)
     End Sub
 
@@ -102,6 +129,10 @@ Public Class MemorandumiTests
                 Assert.Equal({"1a|2026-12-03"}, Query("SELECT Broj, date(Datum) FROM MEMORANDUMI"))
                 Assert.Equal("1a", window.lblBroj.Text)
                 Assert.Equal("3.12.2026.", window.lblDatum.Text)
+                System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("en-US")
+                window.dtpSelectDatumUpdate.Value = #12/4/2026#
+                Click(window.btnUpdateMemorandum)
+                Assert.Equal({"1a|2026-12-04"}, Query("SELECT Broj, date(Datum) FROM MEMORANDUMI"))
             End Sub)
     End Sub
 
