@@ -380,6 +380,6 @@ Public Class Biraci
     Private Sub Biraci_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         memorandumID = CType(lblMemorandumID.Text, Integer)
         Memorandumi.Show()
-        Memorandumi.SpoljniMomak()
+        Memorandumi.ReloadRecords()
     End Sub
 End Class

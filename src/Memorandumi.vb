@@ -31,7 +31,7 @@ Public Class Memorandumi
     ''' </summary>
     Dim memorandumID As Integer
 
-    Private Sub BiraciPunoletnaLica_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Memorandumi_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         Call Connect()
         Call RefreshRecords()
@@ -41,7 +41,7 @@ Public Class Memorandumi
     End Sub
 
     ' Pozivanje metoda spolja
-    Public Sub SpoljniMomak()
+    Public Sub ReloadRecords()
 
         Call Connect()
         Call RefreshRecords()
@@ -125,12 +125,12 @@ Public Class Memorandumi
             Me.BIRACITableAdapter.FillBy(Me.DBDataSet.BIRACI, memorandumID)
 
             ' Flagovanje BindingManagera, da bi se dodao novi zapis
-            Dim zero = DBDataSet.BIRACI.NewBIRACIRow
+            Dim NewRow = DBDataSet.BIRACI.NewBIRACIRow
             ' Ties the blank row to the shown document, so saving it from the grid files the voter
             ' under that document.
-            zero.ZaglavljeID = memorandumID
+            NewRow.ZaglavljeID = memorandumID
 
-            Me.DBDataSet.BIRACI.Rows.Add(zero)
+            Me.DBDataSet.BIRACI.Rows.Add(NewRow)
 
         Catch ex As System.Exception
 
@@ -393,7 +393,7 @@ Public Class Memorandumi
     ' Broj
     Private Sub btnSearchBroj_Click(sender As Object, e As EventArgs) Handles btnSearchBroj.Click
 
-        Dim memorandimSearch As New DataSet
+        Dim memorandumSearch As New DataSet
 
         Call Connect()
         con.Open()
@@ -404,18 +404,18 @@ Public Class Memorandumi
             daBroj.SelectCommand.Parameters.AddWithValue("@Broj", txtSelectBroj.Text)
 
             Dim memorandumBroj, memorandumDatum As String
-            daBroj.Fill(memorandimSearch, "DataAdapterNameBiracIDSelectBroj")
+            daBroj.Fill(memorandumSearch, "DataAdapterNameBiracIDSelectBroj")
             ' With no match, Rows(0) throws, and the Catch reports it as "not found". With several
             ' matches, only the first is used.
-            memorandumID = memorandimSearch.Tables("DataAdapterNameBiracIDSelectBroj").Rows(0)(0)
-            memorandumBroj = memorandimSearch.Tables("DataAdapterNameBiracIDSelectBroj").Rows(0)(1)
-            memorandumDatum = memorandimSearch.Tables("DataAdapterNameBiracIDSelectBroj").Rows(0)(2)
+            memorandumID = memorandumSearch.Tables("DataAdapterNameBiracIDSelectBroj").Rows(0)(0)
+            memorandumBroj = memorandumSearch.Tables("DataAdapterNameBiracIDSelectBroj").Rows(0)(1)
+            memorandumDatum = memorandumSearch.Tables("DataAdapterNameBiracIDSelectBroj").Rows(0)(2)
 
             Me.BIRACITableAdapter.FillBy(Me.DBDataSet.BIRACI, memorandumID)
-            Dim prvi = DBDataSet.BIRACI.NewBIRACIRow
-            prvi.ZaglavljeID = memorandumID
+            Dim NewRow = DBDataSet.BIRACI.NewBIRACIRow
+            NewRow.ZaglavljeID = memorandumID
 
-            Me.DBDataSet.BIRACI.Rows.Add(prvi)
+            Me.DBDataSet.BIRACI.Rows.Add(NewRow)
 
             ' Keeps the last matching index. If the ID is not in the cached rows, the current
             ' index is left as it was.
@@ -460,10 +460,10 @@ Public Class Memorandumi
             memorandumID = memorandumSearch.Tables("DataAdapterNameBiracIDSelectDatum").Rows(0)(0)
 
             Me.BIRACITableAdapter.FillBy(Me.DBDataSet.BIRACI, memorandumID)
-            Dim prvi = DBDataSet.BIRACI.NewBIRACIRow
-            prvi.ZaglavljeID = memorandumID
+            Dim NewRow = DBDataSet.BIRACI.NewBIRACIRow
+            NewRow.ZaglavljeID = memorandumID
 
-            Me.DBDataSet.BIRACI.Rows.Add(prvi)
+            Me.DBDataSet.BIRACI.Rows.Add(NewRow)
 
 
             For j As Integer = 0 To dsMemorandumi.Tables("DataAdapterNameMemorandumi").Rows.Count - 1
