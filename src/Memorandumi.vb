@@ -86,7 +86,7 @@ Public Class Memorandumi
         countRowsMemorandumi = maxRowsMemorandumi - 1
 
         ' Podaci o broju dokumenata
-        lblBrojDokumenata.Text = "Број докумената: " & CStr(maxRowsMemorandumi)
+        lblBrojDokumenata.Text = "Број докумената: " & maxRowsMemorandumi
 
     End Sub
 
@@ -294,7 +294,7 @@ Public Class Memorandumi
                 MsgBox("Нови документ је формиран ! ")
 
             Catch ex As System.Exception
-                MsgBox("Дошло је до грешке ! " & Chr(13) & Chr(10) & "Нови документ није формиран ! ")
+                MsgBox("Дошло је до грешке ! " & vbCrLf & "Нови документ није формиран ! ")
             End Try
 
             Call RefreshRecords()
@@ -311,7 +311,7 @@ Public Class Memorandumi
             dtpInsertDatum.ResetText()
 
         Else
-            message = "Нови документ није формиран ! " & Chr(13) & Chr(10) & "Нисте унели број документа ! "
+            message = "Нови документ није формиран ! " & vbCrLf & "Нисте унели број документа ! "
             MsgBox(message)
         End If
 
@@ -355,7 +355,7 @@ Public Class Memorandumi
             MsgBox("Подаци о бирачима су снимљени ! ")
             Call NavigateRecords()
         Catch ex As Exception
-            MsgBox("Грешка ! Подаци о бирачима нису снимљени ! " & Chr(13) & Chr(10) & "Вредности које сте унели нису валидне ! ")
+            MsgBox("Грешка ! Подаци о бирачима нису снимљени ! " & vbCrLf & "Вредности које сте унели нису валидне ! ")
         End Try
     End Sub
 
