@@ -210,7 +210,6 @@ Public Class Biraci
         Dim itemCheckRegularName As New Regex("\w")
         Dim itemCheckRegularPostal As New Regex("^[0-9]{5,5}$")
         Dim itemCheckRegularNumber As New Regex("^[0-9]{1,3}$")
-        Dim itemCheckRegularStreet As New Regex("^[0-9]{1,4}[/]^[0-9]{1,4}&")
         Dim itemCheckRegularSection As New Regex("\w")
 
         Dim poruka As String

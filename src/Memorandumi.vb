@@ -345,7 +345,6 @@ Public Class Memorandumi
 
     ' Biraci UPDATE
     Private Sub btnUpdateBiraci_Click(sender As Object, e As EventArgs) Handles btnUpdateBiraci.Click
-        Dim poruka As String = ""
         Try
             ' Validate and EndEdit push an unfinished cell edit into the DataTable. Without them,
             ' the value being typed is not saved.
@@ -403,13 +402,10 @@ Public Class Memorandumi
             Dim daBroj As New OleDbDataAdapter(SELECTstringBroj, con)
             daBroj.SelectCommand.Parameters.AddWithValue("@Broj", txtSelectBroj.Text)
 
-            Dim memorandumBroj, memorandumDatum As String
             daBroj.Fill(memorandumSearch, "DataAdapterNameBiracIDSelectBroj")
             ' With no match, Rows(0) throws, and the Catch reports it as "not found". With several
             ' matches, only the first is used.
             memorandumID = memorandumSearch.Tables("DataAdapterNameBiracIDSelectBroj").Rows(0)(0)
-            memorandumBroj = memorandumSearch.Tables("DataAdapterNameBiracIDSelectBroj").Rows(0)(1)
-            memorandumDatum = memorandumSearch.Tables("DataAdapterNameBiracIDSelectBroj").Rows(0)(2)
 
             Me.BIRACITableAdapter.FillBy(Me.DBDataSet.BIRACI, memorandumID)
             Dim NewRow = DBDataSet.BIRACI.NewBIRACIRow
